@@ -18,6 +18,15 @@ Module modMain
     End Sub
 
     ''' <summary>
+    ''' File name formats, in the order of the items in frmImportTitles.ddlType.
+    ''' </summary>
+    Public Enum TitleFormat
+        MP3G_Zipped = 0     'Title - Artist DiscID
+        MP3G_Standard = 1   'DiscID - Artist - Title
+        MP3_Standard = 2    'Artist - Title
+    End Enum
+
+    ''' <summary>
     ''' Import and book layout settings. Only some fields are saved, so the import options that are
     ''' not saved fall back to the LoadConfig defaults on every start.
     ''' </summary>
