@@ -64,6 +64,7 @@ Public Class frmImportTitles
         Config.ImportAutoCapitalize = cbAutoCapitalize.Checked
         Config.ImportClearCurrentList = cbClearCurrentList.Checked
         SaveConfig()
+        GoForImport()
         Me.Dispose()
     End Sub
 
@@ -75,8 +76,67 @@ Public Class frmImportTitles
         lblPath.Text = FolderBrowserDialog1.SelectedPath
     End Sub
 
+    ''' <summary>
+    ''' Adds a row to dtFiles for each .mp3 and .zip file in Config.ImportPath that passes the
+    ''' import filter, its fields read from the file name in Config.ImportTitleFormat.
+    ''' </summary>
     Private Sub GoForImport()
-
+        Dim Depth As IO.SearchOption = IO.SearchOption.TopDirectoryOnly
+        If Config.ImportSubFolders = True Then Depth = IO.SearchOption.AllDirectories
+        If Config.ImportClearCurrentList = True Then dtFiles.Clear()
+        For Each FileName As String In IO.Directory.GetFiles(Config.ImportPath, "*", Depth)
+            Dim Extension As String = LCase(IO.Path.GetExtension(FileName))
+            If Extension <> ".mp3" And Extension <> ".zip" Then Continue For
+            If Config.ImportDateCheck = True AndAlso IO.File.GetLastWriteTime(FileName) < Config.ImportDateCheckMinDate.Date Then Continue For
+            Dim SongName As String = IO.Path.GetFileNameWithoutExtension(FileName)
+            If Config.ImportAutoConvertUnderscores = True Then SongName = Replace(SongName, "_", " ")
+            ' A name without the separators that its format needs is taken whole as the Title.
+            Dim Title As String = SongName, Artist As String = "", Disc As String = ""
+            Dim Fields() As String = Split(SongName, " - ", IIf(Config.ImportTitleFormat = TitleFormat.MP3G_Standard, 3, 2))
+            If UBound(Fields) = 2 Then
+                Disc = Fields(0)
+                Artist = Fields(1)
+                Title = Fields(2)
+            ElseIf UBound(Fields) = 1 And Config.ImportTitleFormat = TitleFormat.MP3_Standard Then
+                Artist = Fields(0)
+                Title = Fields(1)
+            ElseIf UBound(Fields) = 1 And Config.ImportTitleFormat = TitleFormat.MP3G_Zipped Then
+                ' The last word after the separator is the DiscID, the words before it the Artist.
+                Title = Fields(0)
+                Fields(1) = Trim(Fields(1))
+                Artist = Strings.Left(Fields(1), InStrRev(Fields(1), " "))
+                Disc = Mid(Fields(1), InStrRev(Fields(1), " ") + 1)
+            End If
+            Title = Trim(Title)
+            Artist = Trim(Artist)
+            If Config.ImportAutoCapitalize = True Then
+                Title = Capitalize(Title)
+                Artist = Capitalize(Artist)
+            End If
+            Dim Song As DataRow = dtFiles.NewRow()
+            Song("Title") = Title
+            Song("Artist") = Artist
+            Song("Disc") = Trim(Disc)
+            If Config.ImportFilter = True AndAlso InStr(Song(Config.ImportFilterSearchField), Config.ImportFilterSearchText, CompareMethod.Text) = 0 Then Continue For
+            If Registered = False And dtFiles.Rows.Count >= UnregisteredLimit Then
+                MsgBox("Trial mode lists at most " & UnregisteredLimit & " songs.", MsgBoxStyle.Information, "Trial Mode")
+                Exit For
+            End If
+            dtFiles.Rows.Add(Song)
+        Next
     End Sub
+
+    ''' <summary>
+    ''' Upper-cases the first letter of every word, and the letter after a leading "Mc", leaving
+    ''' the other letters as they are: "mcgraw, tim" gives "McGraw, Tim".
+    ''' </summary>
+    Private Function Capitalize(ByVal Text As String) As String
+        Dim Words() As String = Split(Text, " ")
+        For WordNumber As Integer = 0 To UBound(Words)
+            Words(WordNumber) = UCase(Strings.Left(Words(WordNumber), 1)) & Mid(Words(WordNumber), 2)
+            If Strings.Left(Words(WordNumber), 2) = "Mc" Then Words(WordNumber) = "Mc" & UCase(Mid(Words(WordNumber), 3, 1)) & Mid(Words(WordNumber), 4)
+        Next
+        Return Join(Words, " ")
+    End Function
 
 End Class
