@@ -58,6 +58,7 @@ Partial Class frmMAIN
         '
         'grdSongs
         '
+        Me.grdSongs.AllowUserToAddRows = False
         Me.grdSongs.Dock = System.Windows.Forms.DockStyle.Fill
         Me.grdSongs.Name = "grdSongs"
         Me.grdSongs.TabIndex = 0
