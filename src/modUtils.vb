@@ -7,14 +7,15 @@ Module modUtils
         Try
             response = request.GetResponse()
         Catch ex As Exception
-            ' Any request failure returns an empty string, so callers cannot tell a failure from
-            ' an empty download.
-            Return ""
+            ' Any request failure returns Nothing, so callers can tell a failure from an empty
+            ' download.
+            Return Nothing
         End Try
 
-        Dim reader As New System.IO.StreamReader(response.GetResponseStream())
+        Using reader As New System.IO.StreamReader(response.GetResponseStream())
 
-        Return reader.ReadToEnd()
+            Return reader.ReadToEnd()
+        End Using
 
     End Function
 

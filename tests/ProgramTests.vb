@@ -82,7 +82,7 @@ Public Class ProgramTests
         Assert.Equal("hello", DownloadFile(Url))
         Serving.Wait()
         Server.Stop()
-        Assert.Equal("", DownloadFile(Url))
+        Assert.Null(DownloadFile(Url))
     End Sub
 
 End Class
