@@ -13,8 +13,7 @@ Module modMain
         ' This must run before any form is created, or the controls will not pick up visual
         ' styles.
         Application.EnableVisualStyles()
-        Dim mainForm As New frmMAIN
-        Application.Run(mainForm)
+        Application.Run(New frmMAIN)
     End Sub
 
     ''' <summary>
